@@ -684,7 +684,7 @@ Public Class frmQuickSyohn
             ' Sales prices use lblTAXNO; cost prices use lblTAXNO_D.
             taxInfo = gobjTaxmf.GetTaxInfo(fncCheck_CInt(lblTAXNO.Text), intYYYYMMDD)
             If taxInfo IsNot Nothing Then
-                Me.txtUKIN.Text = gobj共通TAX.GetPriceWithoutTax(decUKIN, taxInfo.RITU, 0, gint端数処理).ToString("#,##0")
+                Me.txtUKIN.Text = gobj共通TAX.GetPriceWithoutTax(decUKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0")
             Else
                 strNM = "税率の取得不可、部門をご確認下さい。"
                 MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -710,7 +710,7 @@ Public Class frmQuickSyohn
 
             taxInfo = gobjTaxmf.GetTaxInfo(fncCheck_CInt(lblTAXNO_D.Text), intYYYYMMDD)
             If taxInfo IsNot Nothing Then
-                Me.txtDKIN.Text = gobj共通TAX.GetPriceWithoutTax(decDKIN, taxInfo.RITU, 0, gint端数処理).ToString("#,##0.00")
+                Me.txtDKIN.Text = gobj共通TAX.GetPriceWithoutTax(decDKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0.00")
             Else
                 strNM = "税率の取得不可、部門をご確認下さい。"
                 MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -735,7 +735,7 @@ Public Class frmQuickSyohn
 
             taxInfo = gobjTaxmf.GetTaxInfo(fncCheck_CInt(lblTAXNO.Text), intYYYYMMDD)
             If taxInfo IsNot Nothing Then
-                Me.txtUKINS.Text = gobj共通TAX.GetPriceWithTax(decUKIN, taxInfo.RITU, 0, gint端数処理).ToString("#,##0")
+                Me.txtUKINS.Text = gobj共通TAX.GetPriceWithTax(decUKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0")
             Else
                 strNM = "税率の取得不可、部門をご確認下さい。"
                 MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -756,7 +756,7 @@ Public Class frmQuickSyohn
 
             taxInfo = gobjTaxmf.GetTaxInfo(fncCheck_CInt(lblTAXNO_D.Text), intYYYYMMDD)
             If taxInfo IsNot Nothing Then
-                Me.txtDKINS.Text = gobj共通TAX.GetPriceWithTax(decDKIN, taxInfo.RITU, 0, gint端数処理).ToString("#,##0.00")
+                Me.txtDKINS.Text = gobj共通TAX.GetPriceWithTax(decDKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0.00")
             Else
                 strNM = "税率の取得不可、部門をご確認下さい。"
                 MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -814,7 +814,7 @@ Public Class frmQuickSyohn
             Me.txtUKIN.Text = decUkin.ToString("#,##0")
             taxInfo = gobjTaxmf.GetTaxInfo(fncCheck_CInt(lblTAXNO.Text), intYYYYMMDD)
             If taxInfo IsNot Nothing Then
-                decUkins = gobj共通TAX.GetPriceWithTax(decUkin, taxInfo.RITU, 0, gint端数処理)
+                decUkins = gobj共通TAX.GetPriceWithTax(decUkin, taxInfo.RITU, 0, gintIn端数処理)
                 Me.txtUKINS.Text = decUkins.ToString("#,##0")
             Else
                 strNM = "税率の取得不可、部門をご確認下さい。"
@@ -845,7 +845,7 @@ Public Class frmQuickSyohn
             Me.txtDKIN.Text = decDKin.ToString("#,##0.00")
             taxInfo = gobjTaxmf.GetTaxInfo(fncCheck_CInt(lblTAXNO_D.Text), intYYYYMMDD)
             If taxInfo IsNot Nothing Then
-                decDKins = gobj共通TAX.GetPriceWithTax(decDKin, taxInfo.RITU, 0, gint端数処理)
+                decDKins = gobj共通TAX.GetPriceWithTax(decDKin, taxInfo.RITU, 0, gintIn端数処理)
                 Me.txtDKINS.Text = decDKins.ToString("#,##0.00")
             Else
                 strNM = "税率の取得不可、部門をご確認下さい。"
