@@ -74,7 +74,6 @@ Public Class NnsTextBox
     Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
         MyBase.OnKeyDown(e)
         If e.KeyCode = Keys.Enter AndAlso NnsNextFocus Then
-            e.SuppressKeyPress = True
             Parent.SelectNextControl(Me, True, True, True, True)
         End If
     End Sub
