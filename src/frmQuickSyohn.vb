@@ -158,7 +158,7 @@ Public Class frmQuickSyohn
                 End If
             Case Keys.F12
                 If btn実行.Visible And btn実行.Enabled Then
-                    Call btn実行_Click(sender, e)
+                    Call btn実行_Click(btn実行, e)
                 End If
         End Select
     End Sub
