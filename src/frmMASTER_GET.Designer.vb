@@ -118,7 +118,6 @@ Namespace frmMASTER_GET
             Me.Controls.Add(Me.lvwList)
             Me.Controls.Add(Me.btnSelect)
             Me.Controls.Add(Me.btnClose)
-            Me.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
             Me.MaximizeBox = False
             Me.MinimizeBox = False
