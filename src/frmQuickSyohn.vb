@@ -952,7 +952,7 @@ Public Class frmQuickSyohn
                 End If
                 subGetBumonInfo()
             Else
-                Me.lblBumonNM.Text = C_NM_NG
+                Me.lblBumonNM.Text = fncGetNM_MyTable(gdtbBUMON, fncCheck_CInt(Me.txtBumon.Text))
             End If
             Me.lblBumonNM.Refresh()
         End If

@@ -53,8 +53,12 @@ Public Class SearchTests
         mfrm.lblSiireNM.Text = ""
         subKey(mfrm.txtSiire, Keys.Home)
 
+        subInput(mfrm.txtBumon, "20")
+        mfrm.txtBumon.Focus()
+        subKey(mfrm.txtBumon, Keys.Home)
+
         Assert.False(gFrmMs_Get.mblnOutFlag)
-        Assert.Equal("102 大阪物産", mfrm.txtSiire.Text & " " & mfrm.lblSiireNM.Text)
+        Assert.Equal("102 大阪物産 20 食品", String.Join(" ", mfrm.txtSiire.Text, mfrm.lblSiireNM.Text, mfrm.txtBumon.Text, mfrm.lblBumonNM.Text))
     End Sub
 
     <Fact>
