@@ -34,6 +34,8 @@ Public Module modMain
         Dim frm As frmQuickSyohn = fncCreateQuickSyohn(args)
         frm.ShowDialog()
         Dim intExitCode As Integer = If(frm.gblnOutFlag, 0, 1)
+        ' Disposed before the exit: under Mono, the dialog's message boxes left to the finalizer at
+        ' exit crash the process and change its exit code.
         frm.Dispose()
         Environment.Exit(intExitCode)
     End Sub
