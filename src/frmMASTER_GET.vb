@@ -42,17 +42,20 @@ Namespace frmMASTER_GET
                 Case 9
                     objMaster = New clsMAKER.mclsMAKER
             End Select
-            objMaster.mcnnMate = gobjCommDB.mcnnMate
-            objMaster.mintKAISYA = mintInKaisya
-            mdtbMaster = New DataTable
-            objMaster.fncSQL_DataTable_Index_Get(mdtbMaster)
-
+            ' The range boxes are set while no rows are held, so that their TextChanged lists nothing
+            ' and the rows are listed once, below.
+            mdtbMaster = Nothing
             lblCond1.Text = mstrInCond1_Name
             txtCond1From.Text = mlngInCond1_From.ToString
             txtCond1To.Text = mlngInCond1_To.ToString
             For Each ctrl As Control In New Control() {lblCond1, txtCond1From, lblCond1Kara, txtCond1To}
                 ctrl.Visible = mblnInCond1_Flag
             Next
+
+            objMaster.mcnnMate = gobjCommDB.mcnnMate
+            objMaster.mintKAISYA = mintInKaisya
+            mdtbMaster = New DataTable
+            objMaster.fncSQL_DataTable_Index_Get(mdtbMaster)
             Call subList()
             Me.ActiveControl = lvwList
         End Sub
