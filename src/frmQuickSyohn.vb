@@ -982,13 +982,13 @@ Public Class frmQuickSyohn
 
 
     Private Sub cboSiire_DropDown(sender As Object, e As EventArgs) Handles cboSiire.DropDown
-        ' DropDown widens the combo by the name label's width. The close and commit handlers
-        ' subtract that width.
+        ' DropDown widens the combo by the name label's width. The close handler subtracts that
+        ' width while it is widened: Mono raises DropDownClosed again when a pick moves the focus.
         Me.cboSiire.Width += Me.lblSiireNM.Width
     End Sub
 
     Private Sub cboSiire_DropDownClosed(sender As Object, e As EventArgs) Handles cboSiire.DropDownClosed
-        Me.cboSiire.Width -= Me.lblSiireNM.Width
+        If Me.cboSiire.Width > Me.lblSiireNM.Width Then Me.cboSiire.Width -= Me.lblSiireNM.Width
         If Me.txtCD.Enabled Then
             Me.txtCD.Focus()
         Else
@@ -1005,7 +1005,6 @@ Public Class frmQuickSyohn
         ' order with no sorting or filtering.
         Me.txtSiire.Text = gdtbSIIRE.Rows(Me.cboSiire.SelectedIndex).Item("CD").ToString
         Me.lblSiireNM.Text = gdtbSIIRE.Rows(Me.cboSiire.SelectedIndex).Item("NM").ToString
-        Me.cboSiire.Width -= Me.lblSiireNM.Width
         If Me.txtCD.Enabled Then
             Me.txtCD.Focus()
         Else
@@ -1022,7 +1021,7 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub cboMaker_DropDownClosed(sender As Object, e As EventArgs) Handles cboMaker.DropDownClosed
-        Me.cboMaker.Width -= Me.txtMakerNM.Width
+        If Me.cboMaker.Width > Me.txtMakerNM.Width Then Me.cboMaker.Width -= Me.txtMakerNM.Width
         Me.txtBumon.Focus()
     End Sub
 
@@ -1030,7 +1029,6 @@ Public Class frmQuickSyohn
         ' Same row-order rule for gdtbMAKER.
         Me.txtMaker.Text = gdtbMAKER.Rows(Me.cboMaker.SelectedIndex).Item("CD").ToString
         Me.txtMakerNM.Text = gdtbMAKER.Rows(Me.cboMaker.SelectedIndex).Item("NM").ToString
-        Me.cboMaker.Width -= Me.txtMakerNM.Width
         Me.txtBumon.Focus()
     End Sub
 
@@ -1039,7 +1037,7 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub cboBumon_DropDownClosed(sender As Object, e As EventArgs) Handles cboBumon.DropDownClosed
-        Me.cboBumon.Width -= Me.lblBumonNM.Width
+        If Me.cboBumon.Width > Me.lblBumonNM.Width Then Me.cboBumon.Width -= Me.lblBumonNM.Width
         Me.txtNM.Focus()
     End Sub
 
@@ -1047,7 +1045,6 @@ Public Class frmQuickSyohn
         ' Same row-order rule for gdtbBUMON.
         Me.txtBumon.Text = gdtbBUMON.Rows(Me.cboBumon.SelectedIndex).Item("CD").ToString
         Me.lblBumonNM.Text = gdtbBUMON.Rows(Me.cboBumon.SelectedIndex).Item("NM").ToString
-        Me.cboBumon.Width -= Me.lblBumonNM.Width
         subGetBumonInfo()
         If Me.txtNM.Text = "" Or Me.txtNM.Text = C_NM_NG Then
             Me.txtNM.Text = Me.lblBumonNM.Text

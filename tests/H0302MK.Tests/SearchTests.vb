@@ -73,8 +73,16 @@ Public Class SearchTests
         subInput(mfrm.txtBumon, "99")
         Assert.Equal("未登録", mfrm.lblBumonNM.Text)
 
-        mfrm.cboBumon.SelectedIndex = 2
-        subRaise(mfrm.cboBumon, "OnSelectionChangeCommitted")
+        ' The third row clicked in the open list: the combo is back to its own width after.
+        For Each cbo As ComboBox In {mfrm.cboSiire, mfrm.cboMaker, mfrm.cboBumon}
+            Dim intWidth As Integer = cbo.Width
+            cbo.Focus()
+            cbo.DroppedDown = True
+            Dim ctlList As Object = GetType(ComboBox).GetField("listbox_ctrl", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(cbo)
+            GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctlList, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 1, cbo.ItemHeight * 2 + 1, 0)})
+            Assert.Equal(intWidth, cbo.Width)
+        Next
+        Assert.Equal("103 北海道乳業", mfrm.txtSiire.Text & " " & mfrm.lblSiireNM.Text)
         Assert.Equal("30 菓子 1", String.Join(" ", mfrm.txtBumon.Text, mfrm.lblBumonNM.Text, mfrm.lblTAXNO.Text))
     End Sub
 End Class
