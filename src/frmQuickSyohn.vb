@@ -286,11 +286,11 @@ Public Class frmQuickSyohn
     End Sub
 
     ''' <summary>
-    ''' Despite its name, blnErr carries success. The result is True only when at least one store
-    ''' row was inserted, the maker step did not fail, and no store was recorded as failed.
+    ''' True only when at least one store row was inserted, the maker step did not fail, and no
+    ''' store was recorded as failed.
     ''' </summary>
     Private Function fnc実行() As Boolean
-        Dim blnErr As Boolean
+        Dim blnRet As Boolean
         Dim intRtn As Integer
         Dim intMaker As Integer
         ' Label text without its decoration: "部門ｺｰﾄﾞ*:" becomes "部門ｺｰﾄﾞ" for the message.
@@ -321,16 +321,16 @@ Public Class frmQuickSyohn
         ' store's product row was inserted. With maker code 0, success needs no maker write.
         intRtn = fncInsert_Syohn(strFailTenpo)
         intMaker = fncCheck_CInt(txtMaker.Text)
-        blnErr = False
+        blnRet = False
         If 0 < intRtn Then
             If 0 < intMaker Then
-                blnErr = fncUpSert_Maker(intMaker, txtMakerNM.Text)
-                If Not blnErr Then
+                blnRet = fncUpSert_Maker(intMaker, txtMakerNM.Text)
+                If Not blnRet Then
                     strMes = "登録処理に失敗しました。"
                     MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
             Else
-                blnErr = True
+                blnRet = True
             End If
         End If
         ' A failure in any store, whether product or reorder point, makes the result False even if
@@ -343,11 +343,11 @@ Public Class frmQuickSyohn
                 strMes = "登録処理に失敗しました。"
             End If
             MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            blnErr = False
+            blnRet = False
         End If
         Me.lblMessage.Text = ""
         Me.lblMessage.Refresh()
-        Return blnErr
+        Return blnRet
     End Function
 
     ''' <summary>
@@ -400,7 +400,7 @@ Public Class frmQuickSyohn
     ''' with a separator: failures in stores 3 and 7 give "3, 7, ".
     ''' </summary>
     Private Function fncInsert_Syohn(ByRef strFailTenpo As String) As Integer
-        Dim blnErr As Boolean
+        Dim blnRet As Boolean
         Dim intTenpo As Integer
         Dim lngSyohnCD As Long
         Dim objSyohn As New clsSYOHN.mclsSYOHN
@@ -509,13 +509,13 @@ Public Class frmQuickSyohn
                     If objSyohn_H.fnc発注商品_get() Then
                         objSyohn_H.mudtSYOHN_H(0).mintHATEN = intHatenCyumon
                         objSyohn_H.mbln有効(5) = True
-                        blnErr = objSyohn_H.fnc発注商品_変更()
+                        blnRet = objSyohn_H.fnc発注商品_変更()
                     Else
-                        blnErr = objSyohn_H.fnc発注商品_新規()
+                        blnRet = objSyohn_H.fnc発注商品_新規()
                     End If
 
                     ' A reorder-point failure also adds the store to strFailTenpo.
-                    If Not blnErr Then
+                    If Not blnRet Then
                         strFailTenpo = strFailTenpo & intTenpo.ToString & ", "
                     End If
                 End With
