@@ -869,16 +869,16 @@ Public Class frmQuickSyohn
 
 
     Private Sub txtSiire_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSiire.KeyDown
-        Dim decCode As Long
+        Dim lngCode As Long
         Dim intMaster As Integer
 
         ' Home opens the master search with 8 for suppliers. A negative return means nothing was
         ' chosen, and the name of the current code is shown again.
         If e.KeyCode = Keys.Home Then
             intMaster = 8
-            decCode = fnc検索ByMasterGet(intMaster, Me.lblSiireNM)
-            If Not 0 > decCode Then
-                Me.txtSiire.Text = decCode.ToString
+            lngCode = fnc検索ByMasterGet(intMaster, Me.lblSiireNM)
+            If Not 0 > lngCode Then
+                Me.txtSiire.Text = lngCode.ToString
             Else
                 Me.lblSiireNM.Text = fncGetNM_MyTable(gdtbSIIRE, fncCheck_CInt(Me.txtSiire.Text))
             End If
@@ -887,14 +887,14 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub txtSiire_DoubleClick(sender As Object, e As EventArgs) Handles lblSiireCD.Click, txtSiire.DoubleClick
-        Dim decCode As Long
+        Dim lngCode As Long
         Dim intMaster As Integer
 
         intMaster = 8
         If Me.txtSiire.Enabled Then
-            decCode = fnc検索ByMasterGet(intMaster, Me.lblSiireNM)
-            If Not 0 > decCode Then
-                Me.txtSiire.Text = decCode.ToString
+            lngCode = fnc検索ByMasterGet(intMaster, Me.lblSiireNM)
+            If Not 0 > lngCode Then
+                Me.txtSiire.Text = lngCode.ToString
                 Me.txtCD.Focus()
             Else
                 Me.lblSiireNM.Text = fncGetNM_MyTable(gdtbSIIRE, fncCheck_CInt(Me.txtSiire.Text))
@@ -905,14 +905,14 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub txtMaker_KeyDown(sender As Object, e As KeyEventArgs) Handles txtMaker.KeyDown
-        Dim decCode As Long
+        Dim lngCode As Long
         Dim intMaster As Integer
 
         If e.KeyCode = Keys.Home Then
             intMaster = 9
-            decCode = fnc検索ByMasterGet(intMaster, Me.txtMakerNM)
-            If Not 0 > decCode Then
-                Me.txtMaker.Text = decCode.ToString
+            lngCode = fnc検索ByMasterGet(intMaster, Me.txtMakerNM)
+            If Not 0 > lngCode Then
+                Me.txtMaker.Text = lngCode.ToString
             Else
                 Me.txtMakerNM.Text = fncGetNM_MyTable(gdtbMAKER, fncCheck_CInt(Me.txtMaker.Text))
             End If
@@ -921,14 +921,14 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub txtMaker_DoubleClick(sender As Object, e As EventArgs) Handles lblMakerCD.Click, txtMaker.DoubleClick
-        Dim decCode As Long
+        Dim lngCode As Long
         Dim intMaster As Integer
 
         intMaster = 9
         If Me.txtMaker.Enabled Then
-            decCode = fnc検索ByMasterGet(intMaster, Me.txtMakerNM)
-            If Not 0 > decCode Then
-                Me.txtMaker.Text = decCode.ToString
+            lngCode = fnc検索ByMasterGet(intMaster, Me.txtMakerNM)
+            If Not 0 > lngCode Then
+                Me.txtMaker.Text = lngCode.ToString
                 Me.txtMakerNM.Focus()
             Else
                 Me.txtMakerNM.Text = fncGetNM_MyTable(gdtbMAKER, fncCheck_CInt(Me.txtMaker.Text))
@@ -939,14 +939,14 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub txtBumon_KeyDown(sender As Object, e As KeyEventArgs) Handles txtBumon.KeyDown
-        Dim decCode As Long
+        Dim lngCode As Long
         Dim intMaster As Integer
 
         If e.KeyCode = Keys.Home Then
             intMaster = 5
-            decCode = fnc検索ByMasterGet(intMaster, Me.lblBumonNM)
-            If Not 0 > decCode Then
-                Me.txtBumon.Text = decCode.ToString
+            lngCode = fnc検索ByMasterGet(intMaster, Me.lblBumonNM)
+            If Not 0 > lngCode Then
+                Me.txtBumon.Text = lngCode.ToString
                 If Me.txtNM.Text = "" Or Me.txtNM.Text = C_NM_NG Then
                     Me.txtNM.Text = Me.lblBumonNM.Text
                 End If
@@ -959,14 +959,14 @@ Public Class frmQuickSyohn
     End Sub
 
     Private Sub txtBumon_DoubleClick(sender As Object, e As EventArgs) Handles lblBumonCD.Click, txtBumon.DoubleClick
-        Dim decCode As Long
+        Dim lngCode As Long
         Dim intMaster As Integer
 
         intMaster = 5
         If Me.txtBumon.Enabled Then
-            decCode = fnc検索ByMasterGet(intMaster, Me.lblBumonNM)
-            If Not 0 > decCode Then
-                Me.txtBumon.Text = decCode.ToString
+            lngCode = fnc検索ByMasterGet(intMaster, Me.lblBumonNM)
+            If Not 0 > lngCode Then
+                Me.txtBumon.Text = lngCode.ToString
                 subGetBumonInfo()
                 If Me.txtNM.Text = "" Or Me.txtNM.Text = C_NM_NG Then
                     Me.txtNM.Text = Me.lblBumonNM.Text
@@ -1058,7 +1058,7 @@ Public Class frmQuickSyohn
     ''' </summary>
     Private Function fnc検索ByMasterGet(ByVal intMaster As Integer, _
                                        Optional ByVal lblNM As Control = Nothing) As Long
-        Dim decCode As Long = -1
+        Dim lngCode As Long = -1
         Dim nextForm As frmMASTER_GET.mfrmMASTER_GET
 
         nextForm = gFrmMs_Get
@@ -1124,13 +1124,13 @@ Public Class frmQuickSyohn
                     Case Else
                         Call Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                 End Select
-                decCode = .mlngOutCD
+                lngCode = .mlngOutCD
                 If lblNM IsNot Nothing Then
                     lblNM.Text = RTrim(.mstrOutNM)
                 End If
             End If
         End With
-        Return decCode
+        Return lngCode
     End Function
 
     '仕入先のDataTableを設定する
