@@ -1059,12 +1059,9 @@ Public Class frmQuickSyohn
     Private Function fnc検索ByMasterGet(ByVal intMaster As Integer, _
                                        Optional ByVal lblNM As Control = Nothing) As Long
         Dim lngCode As Long = -1
-        Dim nextForm As frmMASTER_GET.mfrmMASTER_GET
-
-        nextForm = gFrmMs_Get
 
         '検索フォームの初期化
-        With nextForm
+        With gFrmMs_Get
             .mblnInCond1_Flag = False
             .mstrInCond1_Name = ""
             .mlngInCond1_From = 0
