@@ -669,14 +669,12 @@ Public Class frmQuickSyohn
 
     Private Sub txtUKINS_Validated(sender As Object, e As EventArgs) Handles txtUKINS.Validated
         Dim decUKIN As Decimal
-        Dim intBumon As Integer
         Dim strNM As String
 
         ' The tax-excluded price is derived only while it is still "0" or empty. The test string
         ' must match the field's zero format, which is why the cost handlers test "0.00".
         If Me.txtUKIN.Text = "0" Or Me.txtUKIN.Text = "" Then
             decUKIN = fncCheck_CDec(Me.txtUKINS.Text)
-            intBumon = fncCheck_CInt(Me.txtBumon.Text)
             ' Today's date as an 8-digit yyyyMMdd integer selects the tax rate in effect.
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
@@ -698,13 +696,11 @@ Public Class frmQuickSyohn
 
     Private Sub txtDKINS_Validated(sender As Object, e As EventArgs) Handles txtDKINS.Validated
         Dim decDKIN As Decimal
-        Dim intBumon As Integer
         Dim strNM As String
 
         ' Same rule for cost, using the two-decimal zero string.
         If Me.txtDKIN.Text = "0.00" Or Me.txtDKIN.Text = "" Then
             decDKIN = fncCheck_CDec(Me.txtDKINS.Text)
-            intBumon = fncCheck_CInt(Me.txtBumon.Text)
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
@@ -722,14 +718,12 @@ Public Class frmQuickSyohn
     End Sub
     Private Sub txtUKIN_Validated(sender As Object, e As EventArgs) Handles txtUKIN.Validated
         Dim decUKIN As Decimal
-        Dim intBumon As Integer
         Dim strNM As String
 
         ' The reverse direction: the tax-included price is filled from the excluded one while it
         ' is still zero or empty. No amount check follows here.
         If Me.txtUKINS.Text = "0" Or Me.txtUKINS.Text = "" Then
             decUKIN = fncCheck_CDec(Me.txtUKIN.Text)
-            intBumon = fncCheck_CInt(Me.txtBumon.Text)
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
@@ -745,12 +739,10 @@ Public Class frmQuickSyohn
 
     Private Sub txtDKIN_Validated(sender As Object, e As EventArgs) Handles txtDKIN.Validated
         Dim decDKIN As Decimal
-        Dim intBumon As Integer
         Dim strNM As String
 
         If Me.txtDKINS.Text = "0.00" Or Me.txtDKINS.Text = "" Then
             decDKIN = fncCheck_CDec(Me.txtDKIN.Text)
-            intBumon = fncCheck_CInt(Me.txtBumon.Text)
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
@@ -793,7 +785,6 @@ Public Class frmQuickSyohn
         Dim decWari As Decimal
         Dim decUkin As Decimal
         Dim decUkins As Decimal
-        Dim intBumon As Integer
         Dim strNM As String
 
         ' The ratio check runs before any price is computed.
@@ -805,7 +796,6 @@ Public Class frmQuickSyohn
         ' 800; list price 999 at 50.5 gives 504.495, shown as "504".
         If 0 < decWari Then
             decUkin = CDec(decKakaku * decWari / 100)
-            intBumon = fncCheck_CInt(Me.txtBumon.Text)
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
@@ -828,7 +818,6 @@ Public Class frmQuickSyohn
         Dim decWari As Decimal
         Dim decDKin As Decimal
         Dim decDKins As Decimal
-        Dim intBumon As Integer
         Dim strNM As String
 
         If CheckHumanError(sender) Then Return
@@ -838,7 +827,6 @@ Public Class frmQuickSyohn
         If 0 < decWari Then
             ' Example: list price 1,000 at 60.25 gives 602.5, shown as "602.50".
             decDKin = CDec(decKakaku * decWari / 100)
-            intBumon = fncCheck_CInt(Me.txtBumon.Text)
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
