@@ -669,7 +669,7 @@ Public Class frmQuickSyohn
 
     Private Sub txtUKINS_Validated(sender As Object, e As EventArgs) Handles txtUKINS.Validated
         Dim decUKIN As Decimal
-        Dim strNM As String
+        Dim strMes As String
 
         ' The tax-excluded price is derived only while it is still "0" or empty. The test string
         ' must match the field's zero format, which is why the cost handlers test "0.00".
@@ -684,8 +684,8 @@ Public Class frmQuickSyohn
             If taxInfo IsNot Nothing Then
                 Me.txtUKIN.Text = gobj共通TAX.GetPriceWithoutTax(decUKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0")
             Else
-                strNM = "税率の取得不可、部門をご確認下さい。"
-                MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                strMes = "税率の取得不可、部門をご確認下さい。"
+                MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
 
@@ -696,7 +696,7 @@ Public Class frmQuickSyohn
 
     Private Sub txtDKINS_Validated(sender As Object, e As EventArgs) Handles txtDKINS.Validated
         Dim decDKIN As Decimal
-        Dim strNM As String
+        Dim strMes As String
 
         ' Same rule for cost, using the two-decimal zero string.
         If Me.txtDKIN.Text = "0.00" Or Me.txtDKIN.Text = "" Then
@@ -708,8 +708,8 @@ Public Class frmQuickSyohn
             If taxInfo IsNot Nothing Then
                 Me.txtDKIN.Text = gobj共通TAX.GetPriceWithoutTax(decDKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0.00")
             Else
-                strNM = "税率の取得不可、部門をご確認下さい。"
-                MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                strMes = "税率の取得不可、部門をご確認下さい。"
+                MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
 
@@ -718,7 +718,7 @@ Public Class frmQuickSyohn
     End Sub
     Private Sub txtUKIN_Validated(sender As Object, e As EventArgs) Handles txtUKIN.Validated
         Dim decUKIN As Decimal
-        Dim strNM As String
+        Dim strMes As String
 
         ' The reverse direction: the tax-included price is filled from the excluded one while it
         ' is still zero or empty. No amount check follows here.
@@ -731,15 +731,15 @@ Public Class frmQuickSyohn
             If taxInfo IsNot Nothing Then
                 Me.txtUKINS.Text = gobj共通TAX.GetPriceWithTax(decUKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0")
             Else
-                strNM = "税率の取得不可、部門をご確認下さい。"
-                MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                strMes = "税率の取得不可、部門をご確認下さい。"
+                MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
     End Sub
 
     Private Sub txtDKIN_Validated(sender As Object, e As EventArgs) Handles txtDKIN.Validated
         Dim decDKIN As Decimal
-        Dim strNM As String
+        Dim strMes As String
 
         If Me.txtDKINS.Text = "0.00" Or Me.txtDKINS.Text = "" Then
             decDKIN = fncCheck_CDec(Me.txtDKIN.Text)
@@ -750,8 +750,8 @@ Public Class frmQuickSyohn
             If taxInfo IsNot Nothing Then
                 Me.txtDKINS.Text = gobj共通TAX.GetPriceWithTax(decDKIN, taxInfo.RITU, 0, gintIn端数処理).ToString("#,##0.00")
             Else
-                strNM = "税率の取得不可、部門をご確認下さい。"
-                MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                strMes = "税率の取得不可、部門をご確認下さい。"
+                MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
 
@@ -785,7 +785,7 @@ Public Class frmQuickSyohn
         Dim decWari As Decimal
         Dim decUkin As Decimal
         Dim decUkins As Decimal
-        Dim strNM As String
+        Dim strMes As String
 
         ' The ratio check runs before any price is computed.
         If CheckHumanError(sender) Then Return
@@ -807,8 +807,8 @@ Public Class frmQuickSyohn
                 decUkins = gobj共通TAX.GetPriceWithTax(decUkin, taxInfo.RITU, 0, gintIn端数処理)
                 Me.txtUKINS.Text = decUkins.ToString("#,##0")
             Else
-                strNM = "税率の取得不可、部門をご確認下さい。"
-                MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                strMes = "税率の取得不可、部門をご確認下さい。"
+                MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
     End Sub
@@ -818,7 +818,7 @@ Public Class frmQuickSyohn
         Dim decWari As Decimal
         Dim decDKin As Decimal
         Dim decDKins As Decimal
-        Dim strNM As String
+        Dim strMes As String
 
         If CheckHumanError(sender) Then Return
         decWari = fncCheck_CDec(txt原価割合.Text)
@@ -836,8 +836,8 @@ Public Class frmQuickSyohn
                 decDKins = gobj共通TAX.GetPriceWithTax(decDKin, taxInfo.RITU, 0, gintIn端数処理)
                 Me.txtDKINS.Text = decDKins.ToString("#,##0.00")
             Else
-                strNM = "税率の取得不可、部門をご確認下さい。"
-                MessageBox.Show(strNM, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                strMes = "税率の取得不可、部門をご確認下さい。"
+                MessageBox.Show(strMes, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
         End If
     End Sub
