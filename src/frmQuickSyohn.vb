@@ -795,7 +795,7 @@ Public Class frmQuickSyohn
         ' A ratio of 0 or empty leaves prices untouched. Example: list price 1,000 at 80 gives
         ' 800; list price 999 at 50.5 gives 504.495, shown as "504".
         If 0 < decWari Then
-            decUkin = CDec(decKakaku * decWari / 100)
+            decUkin = decKakaku * decWari / 100
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
@@ -826,7 +826,7 @@ Public Class frmQuickSyohn
 
         If 0 < decWari Then
             ' Example: list price 1,000 at 60.25 gives 602.5, shown as "602.50".
-            decDKin = CDec(decKakaku * decWari / 100)
+            decDKin = decKakaku * decWari / 100
             Dim intYYYYMMDD As Integer = CInt(Today.ToString("yyyyMMdd"))
             Dim taxInfo As clsTAXMF.TaxInfo
 
