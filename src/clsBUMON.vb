@@ -13,7 +13,7 @@ Namespace clsBUMON
             Public mintTAXNO_D As Integer
 
             ''' <summary>The tax number of sales prices; 1 where the department has none.</summary>
-            Public ReadOnly Property EffectiveTaxNo1 As Integer
+            Public ReadOnly Property EffectiveTaxNo As Integer
                 Get
                     Return If(mintTAXNO = 0, 1, mintTAXNO)
                 End Get

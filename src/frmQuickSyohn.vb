@@ -643,7 +643,7 @@ Public Class frmQuickSyohn
             If Me.txtNM.Text = "" Or Me.txtNM.Text = C_NM_NG Then
                 Me.txtNM.Text = Me.lblBumonNM.Text
             End If
-            Me.lblTAXNO.Text = gobjBumon.mudtBUMON(0).EffectiveTaxNo1.ToString()
+            Me.lblTAXNO.Text = gobjBumon.mudtBUMON(0).EffectiveTaxNo.ToString()
             Me.lblTAXNO_D.Text = gobjBumon.mudtBUMON(0).EffectiveTaxNoD.ToString()
         Else
             Me.lblBumonNM.Text = C_NM_NG
