@@ -297,7 +297,7 @@ Public Class frmQuickSyohn
         Dim strNM As String = Trim(lblBumonCD.Text).Replace("*", "").Replace(":", "")
         Dim strMes As String
         Dim strFailTenpo As String
-        Dim dsMes As New DialogResult
+        Dim dsMes As DialogResult
 
         strMes = ""
         ' The department code must exist in gdtbBUMON before anything is written.
